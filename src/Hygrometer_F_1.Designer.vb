@@ -188,7 +188,6 @@ Partial Class Hygrometer_F_1
         '
         'SP
         '
-        Me.SP.DiscardNull = True
         '
         'ToolStripStatusLabel1
         '
@@ -433,7 +432,6 @@ Partial Class Hygrometer_F_1
         '
         'Min
         '
-        Me.Min.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Min.BackColor = System.Drawing.Color.LightGray
         Me.Min.Controls.Add(Me.Text_RMinT)
         Me.Min.Controls.Add(Me.Text_RMin)

@@ -563,5 +563,13 @@ Public Class Hygrometer_F_1
 
     End Sub
 
+    ''' <summary>
+    ''' The text the chart shows when the pointer rests on a point: the curve's label, the point's
+    ''' value and its count (x). For example, "Temp: 24.5 (Counts: 3)".
+    ''' </summary>
+    Private Function MyPointValueHandler(ByVal sender As ZedGraph.ZedGraphControl, ByVal pane As ZedGraph.GraphPane, ByVal curve As ZedGraph.CurveItem, ByVal iPt As Integer) As String
+        Dim pt As ZedGraph.PointPair = curve(iPt)
+        Return curve.Label.Text & ": " & pt.Y & " (Counts: " & pt.X & ")"
+    End Function
 
 End Class
