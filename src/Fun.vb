@@ -254,12 +254,13 @@ Module Fun
             Exit Sub
         End If
 
-        ' Val reads only the leading number, so the unit suffix stored with the value is ignored.
+        ' Val reads only the leading number, so the unit letter stored with a temperature is ignored.
+        ' The RH boxes are cut at the space first, since Val("50.1 %Rh") throws on the '%'.
         If Val(Tmp) > Val(Hygrometer_F_1.Text_TMax.Text) Then
             Hygrometer_F_1.Text_TMax.Text = Tmp & " " & C_F_State
             Hygrometer_F_1.Text_TMaxT.Text = NTime
         End If
-        If Val(Rh) > Val(Hygrometer_F_1.Text_RMax.Text) Then
+        If Val(Rh) > Val(Split(Hygrometer_F_1.Text_RMax.Text)(0)) Then
             Hygrometer_F_1.Text_RMax.Text = Rh & " %Rh"
             Hygrometer_F_1.Text_RMaxT.Text = NTime
         End If
@@ -267,7 +268,7 @@ Module Fun
             Hygrometer_F_1.Text_TMin.Text = Tmp & " " & C_F_State
             Hygrometer_F_1.Text_TMinT.Text = NTime
         End If
-        If Val(Rh) < Val(Hygrometer_F_1.Text_RMin.Text) Then
+        If Val(Rh) < Val(Split(Hygrometer_F_1.Text_RMin.Text)(0)) Then
             Hygrometer_F_1.Text_RMin.Text = Rh & " %Rh"
             Hygrometer_F_1.Text_RMinT.Text = NTime
         End If
@@ -308,7 +309,8 @@ Module Fun
                     Thread.Sleep(100)
                 Loop Until Now >= Time_Seconds1 Or Hygrometer_F_1.SP.BytesToRead >= 27 Or EndTag = True
 
-                Data_Receive = Hygrometer_F_1.SP.ReadExisting
+                ' No reply reads as an empty one: Mono's ReadExisting throws when nothing has arrived.
+                Data_Receive = If(Hygrometer_F_1.SP.BytesToRead > 0, Hygrometer_F_1.SP.ReadExisting, "")
 
                 ' Gives up once six replies in a row have failed; the reply just read is not
                 ' checked. Closes the port and returns the buttons to the disconnected state.

@@ -1,6 +1,9 @@
 Imports System.Collections.Concurrent
 Imports System.Reflection
 Imports System.Threading
+Imports Xunit.Abstractions
+
+<Assembly: TestCollectionOrderer("Mivilio.Tests.StartTestsFirst", "Mivilio.Tests")>
 
 ''' <summary>
 ''' Test helper: runs each test body on one thread that owns the program's default form, its timers
@@ -61,6 +64,41 @@ Module Harness
         Return form
     End Function
 
+    ''' <summary>
+    ''' The main form as the program leaves it after Load, whatever a test before did: every control
+    ''' enabled but Record and Pause, the listed ports in CB_Ports, the Main tab in front.
+    ''' </summary>
+    Function Restarted() As Hygrometer_F_1
+        Dim f As Hygrometer_F_1 = MainForm()
+        EnableAll(f)
+        f.BT_Receive.Enabled = False
+        f.BT_Stop.Enabled = False
+        f.CB_Ports.Items.Clear()
+        GetSerialPort(f.CB_Ports)
+        f.TabControl1.SelectedIndex = 0
+        Shown.Clear()
+        Return f
+    End Function
+
+    Private Sub EnableAll(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            c.Enabled = True
+            EnableAll(c)
+        Next
+    End Sub
+
+    ''' <summary>Manual Connect to the device stand-in, playing these readings.</summary>
+    Function Connected(ByVal ParamArray readings() As String) As Hygrometer_F_1
+        PlayDevice(readings)
+        Dim f As Hygrometer_F_1 = Restarted()
+        f.TabControl1.SelectedIndex = 1
+        f.CB_Ports.SelectedItem = "/dev/ttyUSB0"
+        f.BT_Con.PerformClick()
+        f.TabControl1.SelectedIndex = 0
+        f.CB_SP_Time.SelectedItem = "2"
+        Return f
+    End Function
+
     ''' <summary>Lets the form's messages and timers run for a while.</summary>
     Sub Pump(ByVal seconds As Double)
         WaitFor(Function() False, seconds)
@@ -81,7 +119,7 @@ Module Harness
     ''' none given only stops it.
     ''' </summary>
     Sub PlayDevice(ByVal ParamArray readings() As String)
-        Dim args As String = "stubs/device.sh"
+        Dim args As String = New Uri(New Uri(GetType(Harness).Assembly.CodeBase), "../../../../../stubs/device.sh").LocalPath
         If readings.Length > 0 Then
             Dim file As String = IO.Path.GetTempFileName()
             IO.File.WriteAllLines(file, readings)
@@ -90,3 +128,12 @@ Module Harness
         Process.Start(New ProcessStartInfo("bash", args) With {.UseShellExecute = False}).WaitForExit()
     End Sub
 End Module
+
+''' <summary>Runs StartTests first, since the form is loaded once and the other tests change it.</summary>
+Public Class StartTestsFirst
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(ByVal collections As IEnumerable(Of ITestCollection)) As IEnumerable(Of ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return collections.OrderBy(Function(c) If(c.DisplayName.Contains("StartTests"), 0, 1))
+    End Function
+End Class
