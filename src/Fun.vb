@@ -187,10 +187,10 @@ Module Fun
 
     Public Sub FWNow(ByRef path As String, ByRef DataString As String)
         Try
-            ' Appends one line, opening and closing the file on each call. The path must contain
-            ' '\', because the folder part is cut at the last one. All errors are swallowed.
+            ' Appends one line, opening and closing the file on each call. The folder part is cut at
+            ' the last '\' or '/' (the save dialog gives '/' under Mono). All errors are swallowed.
             If DataString IsNot Nothing And Not path.Equals("") Then
-                CreateDirectory(path.Substring(0, path.LastIndexOf("\")))
+                CreateDirectory(path.Substring(0, path.LastIndexOfAny("\/".ToCharArray())))
                 Dim sw As New StreamWriter(path, True, encoding)
                 sw.WriteLine(DataString)
                 sw.Close()

@@ -8,11 +8,13 @@ Imports Xunit.Abstractions
 ''' <summary>
 ''' Test helper: runs each test body on one thread that owns the program's default form, its timers
 ''' and its MsgBoxes, the way the program's own message loop does. Each MsgBox the program shows is
-''' closed by a timer on that thread, after its text is kept in Shown and OnMsgBox has run.
+''' closed by a timer on that thread, after its text is kept in Shown and OnMsgBox has run; for
+''' another modal form, such as a file dialog, that timer runs WhileModal once.
 ''' </summary>
 Module Harness
     Public ReadOnly Shown As New List(Of String)
     Public OnMsgBox As Action(Of String)
+    Public WhileModal As Action
     Private ReadOnly Jobs As New BlockingCollection(Of Action)
     Private Worker As Thread
 
@@ -52,6 +54,10 @@ Module Harness
                 Shown.Add(text.GetValue(f))
                 If OnMsgBox IsNot Nothing Then OnMsgBox(text.GetValue(f))
                 f.Close()
+            ElseIf f IsNot Global.Mivilio.My.MyProject.Forms.Hygrometer_F_1 AndAlso f.Visible AndAlso WhileModal IsNot Nothing Then
+                Dim body As Action = WhileModal
+                WhileModal = Nothing
+                body()
             End If
         Next
     End Sub
