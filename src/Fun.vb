@@ -78,7 +78,7 @@ Module Fun
     Sub SearchDevice(ByVal SerialPort As Object, ByVal PortSelected As Object)
         Try
             GetSerialPort(PortSelected)
-            Connect(SerialPort, PortSelected)
+            Connect(SerialPort, PortSelected.Text)
         Catch
         End Try
     End Sub
@@ -159,9 +159,8 @@ Module Fun
     End Function
 
     ''' <summary>
-    ''' Sums the character codes of characters 1-25 of Data and compares the low byte, as text from
-    ''' Hex, with CheckSum. Hex gives uppercase digits with no leading zero, so CheckSum must match
-    ''' that form. Also sets C_F_Device from character 16 of Data_Receive, the unit letter after the
+    ''' Sums the character codes of characters 1-25 of Data and compares the low byte, as two
+    ''' uppercase hex digits (a leading zero below 16), with CheckSum. Also sets C_F_Device from character 16 of Data_Receive, the unit letter after the
     ''' temperature in the sample frame.
     ''' </summary>
     Function CheckData(ByVal Data As String, ByVal CheckSum As String) As Boolean
@@ -177,7 +176,7 @@ Module Fun
         '          0123456789111111111122222222223
         C_F_Device = Mid(Data_Receive, 16, 1)
         Dim CheckR As String
-        CheckR = Hex(CkeckS Mod 256)
+        CheckR = Hex(CkeckS Mod 256).PadLeft(2, "0"c)
         If CheckR = CheckSum Then
             Return True
         End If
@@ -327,6 +326,16 @@ Module Fun
                     Hygrometer_F_1.CB_Ports.Enabled = True
                     Hygrometer_F_1.CB_SP_Time.Enabled = True
                     Hygrometer_F_1.CB_SP_Times.Enabled = True
+                    Hygrometer_F_1.Text_DataPath.Enabled = True
+                    Hygrometer_F_1.BT_Fname.Enabled = True
+                    Hygrometer_F_1.CHB_T.Enabled = True
+                    Hygrometer_F_1.CHB_R.Enabled = True
+                    Hygrometer_F_1.RB_C.Enabled = True
+                    Hygrometer_F_1.RB_F.Enabled = True
+                    Hygrometer_F_1.Text_ALTL.Enabled = True
+                    Hygrometer_F_1.Text_ALTH.Enabled = True
+                    Hygrometer_F_1.Text_ALRL.Enabled = True
+                    Hygrometer_F_1.Text_ALRH.Enabled = True
                     Exit Sub
                 End If
 
@@ -359,7 +368,7 @@ Module Fun
             '          0123456789111111111122222222
             Dim NTemp As Double = CDbl(Data_Receive.Substring(InStr(Data_Receive, ";"), 6))
             ' Reads six characters after the second ';' as RH. CDbl throws on non-numeric text,
-            ' and the outer Catch then drops the reading.
+            ' and the outer Catch then drops the reading and starts the log timer that a retry stopped.
             Dim NRh As Double = CDbl(Data_Receive.Substring(InStr(InStr(1, Data_Receive, ";") + 1, Data_Receive, ";"), 6))
 
             Dim lvi As New ListViewItem
@@ -444,6 +453,7 @@ Module Fun
                 Hygrometer_F_1.ZG1.AxisChange()
                 Hygrometer_F_1.ZG1.Invalidate()
         Catch ex As Exception
+            Hygrometer_F_1.Timer_Log.Start()
 
         End Try
     End Sub

@@ -302,11 +302,12 @@ Public Class Hygrometer_F_1
     Private Sub BT_Stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Stop.Click
 
         ' MsgBox is modal, so sampling halts until the box is closed. Re-enabling restarts the
-        ' interval, so the next sample comes a full interval later.
+        ' interval, so the next sample comes a full interval later; before Record it stays off.
+        Dim Sampling As Boolean = Timer_Log.Enabled
         Timer_Log.Enabled = False
 
         MsgBox(" Pause!")
-        Timer_Log.Enabled = True
+        Timer_Log.Enabled = Sampling
     End Sub
 
     Private Sub BT_Con_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_Con.Click
@@ -368,6 +369,16 @@ Public Class Hygrometer_F_1
             BT_Receive.Enabled = True
             CB_SP_Time.Enabled = True
             CB_SP_Times.Enabled = True
+            Text_DataPath.Enabled = True
+            BT_Fname.Enabled = True
+            CHB_T.Enabled = True
+            CHB_R.Enabled = True
+            RB_C.Enabled = True
+            RB_F.Enabled = True
+            Text_ALTL.Enabled = True
+            Text_ALTH.Enabled = True
+            Text_ALRL.Enabled = True
+            Text_ALRH.Enabled = True
 
         Else
             TCount += 1
@@ -446,7 +457,7 @@ Public Class Hygrometer_F_1
         Call TableSet()
     End Sub
 
-    Private Sub Text_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text_ALTH.TextChanged, Text_ALRH.TextChanged, Text_ALTL.TextChanged, Text_ALRL.TextChanged
+    Private Sub Text_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text_ALTH.TextChanged, Text_ALRH.TextChanged, Text_ALTL.TextChanged, Text_ALRL.TextChanged, Text_ALTH.LostFocus, Text_ALTL.LostFocus, Text_ALRL.LostFocus
         'Don't want input string and period accept only one
 
         Dim TextLen As Integer = sender.TextLength
@@ -516,15 +527,16 @@ Public Class Hygrometer_F_1
         End If
 
         ' This compares values read before any clamping above. When the high is below the low, the
-        ' high box takes the low box's current text.
-        If t_h < t_l Then
+        ' high box takes the low box's current text. This rule and the RH low limit wait while the
+        ' box is typed in, until it loses focus, so a first digit under the low can be typed on.
+        If t_h < t_l And Not sender.Focused Then
             Text_ALTH.Text = Text_ALTL.Text
         End If
 
         If rh_h > AL_High_RH Then
             Text_ALRH.Text = AL_High_RH
         End If
-        If rh_l <= AL_Low_RH Then
+        If rh_l <= AL_Low_RH And Not sender.Focused Then
             Text_ALRL.Text = AL_Low_RH
         End If
 

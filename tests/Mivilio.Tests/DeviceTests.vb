@@ -30,6 +30,11 @@ Public Class DeviceTests
                 Assert.True(f.SP.IsOpen)
                 Assert.True(f.BT_Receive.Enabled)
                 Assert.False(f.BT_Con.Enabled)
+
+                f.SP.Close()
+                SearchDevice(f.SP, f.CB_Ports)
+                Assert.True(f.SP.IsOpen)
+                Assert.Equal("/dev/ttyUSB0", f.SP.PortName)
             End Sub)
     End Sub
 
@@ -61,20 +66,24 @@ Public Class DeviceTests
                 Assert.Equal({"", "Sampling time:,2,(Sec.)", "Counts:,200", "Max.Tmp:,36.2 C,(C)", "Min.Tmp:,12.5 C,(C)", "Max.RH:,75.3 %Rh,(%RH)", "Min.RH:,48.2 %Rh,(%RH)"}, lines.Skip(7))
                 Assert.Equal("Monitoring Completed !", f.Sys.Text)
                 Assert.False(f.Timer_Log.Enabled)
+                Assert.True(f.BT_Fname.Enabled And f.Text_DataPath.Enabled And f.RB_F.Enabled And f.CHB_T.Enabled And f.Text_ALTH.Enabled)
             End Sub)
     End Sub
 
     <Fact>
-    Sub SixBadRepliesInARowEndInDeviceError()
+    Sub UnreadableReplyIsDroppedAndSixBadRepliesInARowEndInDeviceError()
         OnFormThread(
             Sub()
-                Dim f As Hygrometer_F_1 = Connected("24.0 C 51.6")
+                ' The ';' in the second reply's RH moves its checksum field, so it is retried; the
+                ' third has a good checksum and no number.
+                Dim f As Hygrometer_F_1 = Connected("24.0 C 51.6", "24.1 C 5;1.6", "--.- C 50.0", "24.2 C 52.0")
                 f.BT_Receive.PerformClick()
                 Assert.True(WaitFor(Function() Shown.Contains("Device Error!"), 30))
-                Assert.Equal(1, f.ListView1.Items.Count)
+                Assert.Equal({"24", "24.2"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(3).Text))
                 Assert.False(f.SP.IsOpen)
                 Assert.False(f.Timer_Log.Enabled)
                 Assert.True(f.BT_Search.Enabled And f.BT_Con.Enabled And Not f.BT_Receive.Enabled)
+                Assert.True(f.BT_Fname.Enabled And f.Text_DataPath.Enabled And f.RB_F.Enabled And f.CHB_T.Enabled And f.Text_ALTH.Enabled)
             End Sub)
     End Sub
 
@@ -83,6 +92,9 @@ Public Class DeviceTests
         OnFormThread(
             Sub()
                 Dim f As Hygrometer_F_1 = Connected("24.0 C 51.6", "25.0 C 52.0", "26.0 C 53.0")
+                f.BT_Stop.PerformClick()
+                Assert.False(f.Timer_Log.Enabled)
+                Shown.Clear()
                 f.BT_Receive.PerformClick()
                 Assert.True(WaitFor(Function() f.ListView1.Items.Count = 1, 10))
                 Dim samplingWhileShown As Boolean = True

@@ -59,6 +59,20 @@ Public Class DisplayTests
                 f.Text_ALTH.Text = "10"
                 Assert.Equal("20", f.Text_ALTH.Text)
 
+                ' Typed a digit at a time, as a user types: a high limit under the low, and an RH low
+                ' under its limit, stand until the box is left.
+                f.Text_ALTL.Text = "13"
+                For Each box As TextBox In {f.Text_ALTH, f.Text_ALRL}
+                    box.Focus()
+                    box.Text = ""
+                    box.SelectedText = "3"
+                    box.SelectedText = "0"
+                    Assert.Equal("30", box.Text)
+                    box.Text = "5"
+                    f.BT_Search.Focus()
+                Next
+                Assert.Equal({"13", "11"}, {f.Text_ALTH.Text, f.Text_ALRL.Text})
+
                 f.Text_ALTL.Text = "13"
                 f.Text_ALTH.Text = "33"
                 f.Text_ALRL.Text = "40"
