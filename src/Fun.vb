@@ -160,8 +160,8 @@ Module Fun
 
     ''' <summary>
     ''' Sums the character codes of characters 1-25 of Data and compares the low byte, as two
-    ''' uppercase hex digits (a leading zero below 16), with CheckSum. Also sets C_F_Device from character 16 of Data_Receive, the unit letter after the
-    ''' temperature in the sample frame.
+    ''' uppercase hex digits (a leading zero below 16), with CheckSum. Also sets C_F_Device from
+    ''' character 16 of Data_Receive, the unit letter after the temperature in the sample frame.
     ''' </summary>
     Function CheckData(ByVal Data As String, ByVal CheckSum As String) As Boolean
         Dim CkeckS As Integer = 0
@@ -368,7 +368,8 @@ Module Fun
             '          0123456789111111111122222222
             Dim NTemp As Double = CDbl(Data_Receive.Substring(InStr(Data_Receive, ";"), 6))
             ' Reads six characters after the second ';' as RH. CDbl throws on non-numeric text,
-            ' and the outer Catch then drops the reading and starts the log timer that a retry stopped.
+            ' and the outer Catch then drops the reading and starts the log timer that a retry
+            ' stopped.
             Dim NRh As Double = CDbl(Data_Receive.Substring(InStr(InStr(1, Data_Receive, ";") + 1, Data_Receive, ";"), 6))
 
             Dim lvi As New ListViewItem
