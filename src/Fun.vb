@@ -125,17 +125,12 @@ Module Fun
     ''' Otherwise the value passes through. The label is set to °F either way.
     ''' </summary>
     Public Function C_F_Trans(ByVal Temp As Double)
-        Dim Temp1 As Double
         If C_F_State = "F" And C_F_Device = "C" Then
-            Temp1 = 0
-            Temp1 = 1.8 * Temp + 32
             Hygrometer_F_1.Label_CF.Text = "°F"
-            Return Temp1
+            Return 1.8 * Temp + 32
         Else
-            Dim Temp2 As Double = 0
-            Temp2 = Temp
             Hygrometer_F_1.Label_CF.Text = "°F"
-            Return Temp2
+            Return Temp
         End If
     End Function
 
@@ -144,17 +139,12 @@ Module Fun
     ''' label is set to °C either way.
     ''' </summary>
     Public Function F_C_Trans(ByVal Temp As Double)
-        Dim Temp1 As Double
         If C_F_State = "C" And C_F_Device = "F" Then
-            Temp1 = 0
-            Temp1 = (Temp - 32) / 1.8
             Hygrometer_F_1.Label_CF.Text = "°C"
-            Return Temp1
+            Return (Temp - 32) / 1.8
         Else
-            Dim Temp2 As Double = 0
-            Temp2 = Temp
             Hygrometer_F_1.Label_CF.Text = "°C"
-            Return Temp2
+            Return Temp
         End If
     End Function
 
