@@ -154,11 +154,11 @@ Module Fun
     ''' character 16 of Data_Receive, the unit letter after the temperature in the sample frame.
     ''' </summary>
     Function CheckData(ByVal Data As String, ByVal CheckSum As String) As Boolean
-        Dim CkeckS As Integer = 0
+        Dim CheckS As Integer = 0
 
         Dim i As Integer
         For i = 1 To 25
-            CkeckS = CkeckS + Asc(Mid(Data, i, 1))
+            CheckS = CheckS + Asc(Mid(Data, i, 1))
         Next
 
         '*1;       24.0 C;       51.6 %RH;R;H;R
@@ -166,7 +166,7 @@ Module Fun
         '          0123456789111111111122222222223
         C_F_Device = Mid(Data_Receive, 16, 1)
         Dim CheckR As String
-        CheckR = Hex(CkeckS Mod 256).PadLeft(2, "0"c)
+        CheckR = Hex(CheckS Mod 256).PadLeft(2, "0"c)
         If CheckR = CheckSum Then
             Return True
         End If
