@@ -188,7 +188,7 @@ Module Fun
         End Try
     End Sub
 
-    Public Sub CreatFile()
+    Public Sub CreateFile()
         SaveName = Now.ToString("yyyyMMdd_HHmm_ss")
         ' Replaces DefaultFileName in the path box with a yyyyMMdd_HHmm_ss timestamp, giving each
         ' run its own file.

@@ -270,7 +270,7 @@ Public Class Hygrometer_F_1
 
         Call CleanD()
         Call MessageClean()
-        Call CreatFile()
+        Call CreateFile()
         Call TableSet()
 
         TCount = 0
