@@ -179,8 +179,8 @@ Public Class Hygrometer_F_1
                     SP.DtrEnable = True                ' Enable DTR
                     SP.RtsEnable = True                ' Enable RTS
 
-                    Call Connect(SP, (My.Computer.Ports.SerialPortNames(tt)))
-                    Sys.Text = "Detecting ".ToString + My.Computer.Ports.SerialPortNames(tt).ToString + "....".ToString
+                    Call Connect(SP, My.Computer.Ports.SerialPortNames(tt))
+                    Sys.Text = "Detecting " + My.Computer.Ports.SerialPortNames(tt) + "...."
                     ' "*IDN?" is the SCPI identification query, ended here by a carriage return.
                     SP.Write("*IDN?" + Chr(13))
 
@@ -193,7 +193,6 @@ Public Class Hygrometer_F_1
                     ' Only a reply of exactly 33 bytes is examined. A shorter, longer or late
                     ' reply leaves this port out of the list.
                     If SP.BytesToRead = 33 Then
-                        Dim bValue As Integer = SP.BytesToRead
                         Data_Receive = SP.ReadExisting
 
                         ' InStr returns the 1-based position of Device_Data, so any nonzero
@@ -226,7 +225,7 @@ Public Class Hygrometer_F_1
                 Call Connect(SP, CB_Ports.Text)
                 SP.DtrEnable = True                ' Enable DTR
                 SP.RtsEnable = True                ' Enable RTS
-                Sys.Text = "Device connected:".ToString + CB_Ports.Text
+                Sys.Text = "Device connected:" + CB_Ports.Text
                 BT_Receive.Enabled = True
 
             ElseIf CB_Ports.Items.Count > 1 Then
