@@ -3,7 +3,7 @@ Imports System.IO                    ''約束輸入輸出函數庫資料
 
 Public Class Hygrometer_F_1
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Hygrometer_F_1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '******************* Initial Var. ********************
 
@@ -34,14 +34,14 @@ Public Class Hygrometer_F_1
         End If
 
         '************ Data Sample set **************************
-        Dim strs1() As String = {"2", "5", "10", "20", "30", "60", "120", "300", "600"}
-        CB_SP_Time.Items.AddRange(strs1)
-        ' Index 2 is "10" seconds. Index 0 of strs2 is 200 counts, which matches the X-axis
-        ' maximum set below.
+        Dim sampleTimes() As String = {"2", "5", "10", "20", "30", "60", "120", "300", "600"}
+        CB_SP_Time.Items.AddRange(sampleTimes)
+        ' Index 2 is "10" seconds. Index 0 of sampleCounts is 200 counts, which matches the
+        ' X-axis maximum set below.
         CB_SP_Time.SelectedIndex = 2
 
-        Dim strs2() As String = {"200", "250", "300", "400", "500", "600", "800", "1000", "1440", "2000", "2880", "5000", "6000", "8000", "10000", "15000", "20000"}
-        CB_SP_Times.Items.AddRange(strs2)
+        Dim sampleCounts() As String = {"200", "250", "300", "400", "500", "600", "800", "1000", "1440", "2000", "2880", "5000", "6000", "8000", "10000", "15000", "20000"}
+        CB_SP_Times.Items.AddRange(sampleCounts)
         CB_SP_Times.SelectedIndex = 0
 
         '***********  ListView set *****************************
@@ -387,7 +387,7 @@ Public Class Hygrometer_F_1
 
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Hygrometer_F_1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         EndTag = True
         Timer_Log.Stop()
         SP.Dispose()
@@ -395,7 +395,7 @@ Public Class Hygrometer_F_1
 
     ''' <summary>
     ''' The End statement ends the process without raising FormClosing, so the cleanup in
-    ''' Form1_FormClosing is repeated here.
+    ''' Hygrometer_F_1_FormClosing is repeated here.
     ''' </summary>
     Private Sub BT_End_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_End.Click
         EndTag = True
@@ -552,8 +552,8 @@ Public Class Hygrometer_F_1
     End Sub
 
     Private Sub CHB_T_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CHB_T.CheckedChanged, CHB_R.CheckedChanged
-        ' Curves are touched only when the list has rows. Form1_Load checks both boxes before the
-        ' curves are added.
+        ' Curves are touched only when the list has rows. Hygrometer_F_1_Load checks both boxes
+        ' before the curves are added.
         If ListView1.Items.Count = 0 Then
         Else
             If CHB_T.Checked Then
