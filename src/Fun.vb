@@ -363,8 +363,8 @@ Module Fun
             Dim NRh As Double = CDbl(Data_Receive.Substring(InStr(InStr(1, Data_Receive, ";") + 1, Data_Receive, ";"), 6))
 
             Dim lvi As New ListViewItem
-            Dim ndate As Object = Now.ToString("yyyy.MM.dd")
-            Dim ntime As Object = Now.ToString("HH:mm:ss")
+            Dim ndate As String = Now.ToString("yyyy.MM.dd")
+            Dim ntime As String = Now.ToString("HH:mm:ss")
             LVNum = LVNum + 1
 
             If C_F_State = "F" Then NTemp = C_F_Trans(NTemp)
@@ -391,7 +391,7 @@ Module Fun
                 writedata = CStr(Hygrometer_F_1.ListView1.Items.Count) & vbTab & ndate & vbTab & ntime & vbTab & NTemp & vbTab & vbTab & NRh
             End If
             FWNow(SavePath, writedata)
-            DataRef(CStr(NTemp), CStr(NRh), CStr(ntime))
+            DataRef(CStr(NTemp), CStr(NRh), ntime)
             Hygrometer_F_1.ListView1.Items(Hygrometer_F_1.ListView1.Items.Count - 1).EnsureVisible()
 
             Hygrometer_F_1.Sys.Text = "Monitoring...."
