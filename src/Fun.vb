@@ -121,6 +121,23 @@ Module Fun
     End Sub
 
     ''' <summary>
+    ''' Enables again the file, chart, scale and alarm settings that Record disables, once a run
+    ''' ends with Completed or a device error.
+    ''' </summary>
+    Public Sub EnableSettings()
+        Hygrometer_F_1.Text_DataPath.Enabled = True
+        Hygrometer_F_1.BT_Fname.Enabled = True
+        Hygrometer_F_1.CHB_T.Enabled = True
+        Hygrometer_F_1.CHB_R.Enabled = True
+        Hygrometer_F_1.RB_C.Enabled = True
+        Hygrometer_F_1.RB_F.Enabled = True
+        Hygrometer_F_1.Text_ALTL.Enabled = True
+        Hygrometer_F_1.Text_ALTH.Enabled = True
+        Hygrometer_F_1.Text_ALRL.Enabled = True
+        Hygrometer_F_1.Text_ALRH.Enabled = True
+    End Sub
+
+    ''' <summary>
     ''' Converts only when the display is °F and the device reports °C, e.g. 24.0 gives 75.2.
     ''' Otherwise the value passes through. The label is set to °F either way.
     ''' </summary>
@@ -316,16 +333,7 @@ Module Fun
                     Hygrometer_F_1.CB_Ports.Enabled = True
                     Hygrometer_F_1.CB_SP_Time.Enabled = True
                     Hygrometer_F_1.CB_SP_Times.Enabled = True
-                    Hygrometer_F_1.Text_DataPath.Enabled = True
-                    Hygrometer_F_1.BT_Fname.Enabled = True
-                    Hygrometer_F_1.CHB_T.Enabled = True
-                    Hygrometer_F_1.CHB_R.Enabled = True
-                    Hygrometer_F_1.RB_C.Enabled = True
-                    Hygrometer_F_1.RB_F.Enabled = True
-                    Hygrometer_F_1.Text_ALTL.Enabled = True
-                    Hygrometer_F_1.Text_ALTH.Enabled = True
-                    Hygrometer_F_1.Text_ALRL.Enabled = True
-                    Hygrometer_F_1.Text_ALRH.Enabled = True
+                    EnableSettings()
                     Exit Sub
                 End If
 

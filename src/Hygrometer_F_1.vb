@@ -368,16 +368,7 @@ Public Class Hygrometer_F_1
             BT_Receive.Enabled = True
             CB_SP_Time.Enabled = True
             CB_SP_Times.Enabled = True
-            Text_DataPath.Enabled = True
-            BT_Fname.Enabled = True
-            CHB_T.Enabled = True
-            CHB_R.Enabled = True
-            RB_C.Enabled = True
-            RB_F.Enabled = True
-            Text_ALTL.Enabled = True
-            Text_ALTH.Enabled = True
-            Text_ALRL.Enabled = True
-            Text_ALRH.Enabled = True
+            Call EnableSettings()
 
         Else
             TCount += 1
